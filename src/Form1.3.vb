@@ -2,14 +2,6 @@ Imports System.IO
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private a1Name() As String
-    Private a1Size() As Long
-    Private a1Date() As Date
-
-    Private a2Name() As String
-    Private a2Size() As Long
-    Private a2Date() As Date
-
     ''' <summary>
     ''' side must be exactly "Source" or "Target". Any other value changes nothing. FavSource and
     ''' FavTarget need an index up to 9.
@@ -156,6 +148,7 @@ Partial Public Class Form1
             ' The merge in LoadTheGrid relies on each list being in ascending order, compared
             ' without regard to case.
             strFiles = Directory.GetFiles(stPath, myMask)
+            Array.Sort(strFiles, Function(x, y) String.CompareOrdinal(UCase(x), UCase(y)))
             For Each strFile In strFiles
                 f = New System.IO.FileInfo(strFile)
                 FileName = f.Name
