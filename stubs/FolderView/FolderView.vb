@@ -23,6 +23,11 @@ Namespace LogicNP.FolderViewControl
             Nodes.Add("")
         End Sub
 
+        Friend Function Child(ByVal name As String) As FolderViewNode
+            LoadChildren()
+            Return Nodes.Cast(Of FolderViewNode).FirstOrDefault(Function(n) n.Text = name)
+        End Function
+
         Friend Sub LoadChildren()
             If Loaded Then Exit Sub
             Loaded = True
@@ -79,15 +84,21 @@ Namespace LogicNP.FolderViewControl
         ''' AfterSelect; with expand the folder's own children are shown too.
         ''' </summary>
         Public Sub SelectNode(ByVal path As String, ByVal expand As Boolean)
+            ' Reading a folder again may drop the selected node; the tree's own selection events
+            ' wait until the folder is chosen.
+            selecting = True
             Dim node = CType(tree.Nodes(0), FolderViewNode)
             For Each part In IO.Path.GetFullPath(path).Split({"/"c}, StringSplitOptions.RemoveEmptyEntries)
-                node.LoadChildren()
-                node.Expand()
-                Dim child = node.Nodes.Cast(Of FolderViewNode).FirstOrDefault(Function(n) n.Text = part)
+                Dim child = node.Child(part)
+                If child Is Nothing Then
+                    ' A folder made since its parent was read: read the parent again.
+                    node.Loaded = False
+                    child = node.Child(part)
+                End If
                 If child Is Nothing Then Exit For
+                node.Expand()
                 node = child
             Next
-            selecting = True
             tree.SelectedNode = node
             selecting = False
             If expand Then
