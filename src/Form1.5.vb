@@ -144,8 +144,8 @@ Partial Public Class Form1
             MsgBox(ex.Message)
         End Try
         ' The grid is refreshed even when the rename fails, so the shown name goes back to what is
-        ' on disk.
-        RefreshTheGrid()
+        ' on disk, once the grid has finished moving off the edited cell.
+        BeginInvoke(New MethodInvoker(AddressOf RefreshTheGrid))
     End Sub
 
     Private Sub Grid1_CellMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles Grid1.CellMouseClick

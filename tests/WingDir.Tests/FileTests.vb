@@ -83,7 +83,8 @@ Public Class FileTests
         RightClick(f, "a.txt", 0)
         f.mnuRename1.PerformClick()
         f.Grid1.EditingControl.Text = "z.txt"
-        f.Grid1.EndEdit()
+        Raise(f.Grid1, "ProcessDialogKey", Keys.Enter)
+        Application.DoEvents()
         Assert.True(File.Exists(Path.Combine(source, "z.txt")))
         Assert.False(File.Exists(Path.Combine(source, "a.txt")))
         Assert.Equal({"b.txt |", "z.txt |"}, Rows(f))
@@ -102,6 +103,7 @@ Public Class FileTests
         f.Grid1.EditingControl.Text = "no/such/z.txt"
         Answer("OK")
         f.Grid1.EndEdit()
+        Application.DoEvents()
         Assert.Single(Seen)
         Assert.True(File.Exists(Path.Combine(source, "a.txt")))
         Assert.Equal({"a.txt |", "| t.txt"}, Rows(f))

@@ -94,8 +94,8 @@ Public Module Ui
         Next
     End Sub
 
-    ''' <summary>Raises a control's own protected event method, as the mouse would.</summary>
-    Sub Raise(ByVal control As Object, ByVal method As String, ByVal e As EventArgs)
+    ''' <summary>Calls a control's own protected method, as the mouse or the keyboard would.</summary>
+    Sub Raise(ByVal control As Object, ByVal method As String, ByVal e As Object)
         control.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {e})
     End Sub
 
