@@ -30,12 +30,11 @@ Public Module Ui
     End Function
 
     ''' <summary>Writes a file whose time is a fixed hour less hoursAgo, so equal ages compare equal.</summary>
-    Function Put(ByVal folder As String, ByVal name As String, Optional ByVal text As String = "x", Optional ByVal hoursAgo As Integer = 1) As String
+    Sub Put(ByVal folder As String, ByVal name As String, Optional ByVal text As String = "x", Optional ByVal hoursAgo As Integer = 1)
         Dim file = Path.Combine(folder, name)
         IO.File.WriteAllText(file, text)
         IO.File.SetLastWriteTime(file, New Date(2026, 1, 1, 12, 0, 0).AddHours(-hoursAgo))
-        Return file
-    End Function
+    End Sub
 
     ''' <summary>Form1 from default settings, shown, with both folders chosen in its trees.</summary>
     Function Open(ByVal source As String, ByVal target As String) As WingDir.Form1
