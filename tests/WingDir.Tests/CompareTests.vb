@@ -2,8 +2,8 @@
 Public Class CompareTests
 
     Private Shared Function RunProgram(ByVal settings As String, ParamArray args As String()) As String
-        Dim me_ = New Uri(GetType(CompareTests).Assembly.CodeBase).LocalPath
-        Dim start As New Diagnostics.ProcessStartInfo("mono", """" & me_ & """ " & String.Join(" ", args)) With {
+        Dim testsExe = New Uri(GetType(CompareTests).Assembly.CodeBase).LocalPath
+        Dim start As New Diagnostics.ProcessStartInfo("mono", """" & testsExe & """ " & String.Join(" ", args)) With {
             .UseShellExecute = False, .RedirectStandardOutput = True}
         start.EnvironmentVariables("XDG_DATA_HOME") = settings
         Using program = Diagnostics.Process.Start(start)
