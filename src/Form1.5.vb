@@ -148,6 +148,12 @@ Partial Public Class Form1
         BeginInvoke(New MethodInvoker(AddressOf RefreshTheGrid))
     End Sub
 
+    Private Sub Grid1_CellBeginEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles Grid1.CellBeginEdit
+        ' Only Rename may begin an edit, as EditMode says. Mono's grid also begins one on a click
+        ' of the current cell, and ending that edit would rename the file held in HoldFileName.
+        If InRename = False Then e.Cancel = True
+    End Sub
+
     Private Sub Grid1_CellMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles Grid1.CellMouseClick
         ' Only right-clicks on data rows in the two name columns open the menu. The row and column
         ' are kept for the menu handlers.
@@ -260,7 +266,9 @@ Partial Public Class Form1
             ' The old name is kept so CellEndEdit can tell whether it changed and knows which file
             ' to rename.
             HoldFileName = Grid1.CurrentCell.Value.ToString
+            InRename = True
             Grid1.BeginEdit(False)
+            InRename = False
         End If
     End Sub
 

@@ -115,6 +115,7 @@ Partial Public Class Form1
 
   Dim ConfirmActions As Boolean = True
   Dim InFormLoad As Boolean = True
+  Dim InRename As Boolean = False
   Dim JustGettingStarted As Boolean = True
   Dim SkipConflicts As Boolean = False
 
