@@ -197,6 +197,9 @@ Partial Public Class Form1
         '07/26/08 adjust the statusStrip controls
         tsPath1.Width = CInt((StatusStrip1.Width - tsMask.Width - 15) / 2)
         tsPath2.Width = tsPath1.Width
+        ' Mono's status strip does not lay its items out again when a resize changes their widths,
+        ' so the mask would be clicked where tsPath1 now lies.
+        StatusStrip1.PerformLayout()
     End Sub
 
     Private Sub FV1_AfterSelect(ByVal sender As Object, ByVal e As LogicNP.FolderViewControl.FolderViewEventArgs) Handles FV1.AfterSelect

@@ -100,12 +100,21 @@ Public Class CompareTests
     <Fact>
     Public Sub Mask_ListsOnlyMatchingFilesAndAnEmptyEntryGivesAll()
         Dim f = Open(NewFolder("a.txt", "b.log"), NewFolder("c.txt"))
+        f.Size = New Size(1000, 750)
+        ' The mouse comes onto the mask where the status bar has it and clicks, after a resize and
+        ' after a new mask.
+        Dim click = Sub()
+                        Dim at = f.tsMask.Bounds.Location + New Size(f.tsMask.Width \ 2, f.tsMask.Height \ 2)
+                        Raise(f.StatusStrip1, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, at.X, at.Y, 0))
+                        Raise(f.StatusStrip1, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, at.X, at.Y, 0))
+                        Raise(f.StatusStrip1, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, at.X, at.Y, 0))
+                    End Sub
         InputText = "*.txt" : Answer("OK")
-        f.tsMask.PerformClick()
+        click()
         Assert.Equal("*.txt", f.tsMask.Text)
         Assert.Equal({"a.txt |", "| c.txt"}, Rows(f))
         InputText = "" : Answer("OK")
-        f.tsMask.PerformClick()
+        click()
         Assert.Equal("*.*", f.tsMask.Text)
         Assert.Equal(3, Rows(f).Length)
         Shut(f)
