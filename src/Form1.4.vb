@@ -239,6 +239,18 @@ Partial Public Class Form1
         End If
     End Sub
 
+    Private Sub Grid1_FontChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Grid1.FontChanged
+        ' Mono's grid keeps the cell and header fonts it was made with, and draws no text in a row
+        ' or header lower than the font, so fonts and heights follow its Font here.
+        Grid1.DefaultCellStyle.Font = Grid1.Font
+        Grid1.ColumnHeadersDefaultCellStyle.Font = Grid1.Font
+        Grid1.RowTemplate.Height = Grid1.Font.Height + 9
+        Grid1.ColumnHeadersHeight = Grid1.RowTemplate.Height
+        For Each row As DataGridViewRow In Grid1.Rows
+            row.Height = Grid1.RowTemplate.Height
+        Next
+    End Sub
+
     Private Sub lblTreeFont_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblTreeFont.Click
         '10/04/06 set the font using FontDialog1
         FontDialog1.Font = My.Settings.TreeFont

@@ -34,7 +34,7 @@ Public Class OptionsTests
 
     <Fact>
     Public Sub Options_AFontIsAppliedOnOkAndKeptAsItWasOnCancel()
-        Dim f = Open(NewFolder(), NewFolder())
+        Dim f = Open(NewFolder("a.txt"), NewFolder())
         Dim before = f.Grid1.Font
         WingDir.My.MySettings.Default.GridFont = New Font(FontFamily.GenericSansSerif, 16)
         WingDir.My.MySettings.Default.TreeFont = WingDir.My.MySettings.Default.GridFont
@@ -44,7 +44,10 @@ Public Class OptionsTests
         Answer("OK", "OK")
         Raise(f.lblGridFont, "OnClick", EventArgs.Empty)
         Raise(f.lblTreeFont, "OnClick", EventArgs.Empty)
-        Assert.Equal(16, f.Grid1.Font.Size)
+        Assert.Equal(16, f.Grid1.Rows(0).Cells(0).InheritedStyle.Font.Size)
+        Assert.Equal(16, f.Grid1.ColumnHeadersDefaultCellStyle.Font.Size)
+        Assert.True(f.Grid1.Rows(0).Height > f.Grid1.Font.Height)
+        Assert.True(f.Grid1.ColumnHeadersHeight > f.Grid1.Font.Height)
         Assert.Equal(16, f.FV2.Font.Size)
         Assert.EndsWith("(16)", f.lblGridFont.Text)
         Shut(f)
@@ -67,6 +70,7 @@ Public Class OptionsTests
         f.Location = New Point(40, 50)
         f.SplitContainer2.SplitterDistance = 150
         WingDir.My.MySettings.Default.SizeF = Color.Blue
+        WingDir.My.MySettings.Default.GridFont = New Font(FontFamily.GenericSerif, 14)
         f.Close()
         WingDir.My.MySettings.Default.Reload()
         Dim g As New WingDir.Form1()
@@ -79,6 +83,8 @@ Public Class OptionsTests
         Assert.Equal(150, g.SplitContainer2.SplitterDistance)
         Assert.Equal(Color.Blue.ToArgb(), g.lblSize.ForeColor.ToArgb())
         Assert.Equal({"| t.txt"}, Rows(g).Where(Function(r) r.EndsWith("t.txt")))
+        Assert.Equal(14, g.Grid1.Rows(0).Cells(0).InheritedStyle.Font.Size)
+        Assert.True(g.Grid1.Rows(0).Height > g.Grid1.Font.Height)
         Shut(g)
     End Sub
 End Class
