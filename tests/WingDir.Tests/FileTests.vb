@@ -77,9 +77,18 @@ Public Class FileTests
     End Sub
 
     <Fact>
-    Public Sub Rename_RenamesTheSourceFileOnDisk()
+    Public Sub Rename_RenamesTheSourceFileOnDiskOnlyFromTheMenu()
         Dim source = NewFolder("a.txt", "b.txt")
         Dim f = Open(source, NewFolder())
+        RightClick(f, "a.txt", 0)
+        f.mnuRename1.PerformClick()
+        f.Grid1.EndEdit()
+        ' Mono's grid begins an edit on a click of the current cell; that edit renames nothing.
+        f.Grid1.CurrentCell = RowOf(f, "b.txt").Cells(0)
+        If f.Grid1.BeginEdit(False) Then f.Grid1.EditingControl.Text = "c.txt"
+        f.Grid1.EndEdit()
+        Application.DoEvents()
+        Assert.Equal({"a.txt", "b.txt"}, Directory.GetFiles(source).Select(AddressOf Path.GetFileName).OrderBy(Function(n) n))
         RightClick(f, "a.txt", 0)
         f.mnuRename1.PerformClick()
         f.Grid1.EditingControl.Text = "z.txt"
@@ -88,22 +97,6 @@ Public Class FileTests
         Assert.True(File.Exists(Path.Combine(source, "z.txt")))
         Assert.False(File.Exists(Path.Combine(source, "a.txt")))
         Assert.Equal({"b.txt |", "z.txt |"}, Rows(f))
-        Shut(f)
-    End Sub
-
-    <Fact>
-    Public Sub Rename_AnEditNotBegunByTheMenuRenamesNothing()
-        Dim source = NewFolder("a.txt", "c.txt")
-        Dim f = Open(source, NewFolder())
-        RightClick(f, "a.txt", 0)
-        f.mnuRename1.PerformClick()
-        f.Grid1.EndEdit()
-        ' Mono's grid begins an edit on a click of the current cell.
-        f.Grid1.CurrentCell = RowOf(f, "c.txt").Cells(0)
-        If f.Grid1.BeginEdit(False) Then f.Grid1.EditingControl.Text = "c2.txt"
-        f.Grid1.EndEdit()
-        Application.DoEvents()
-        Assert.Equal({"a.txt", "c.txt"}, Directory.GetFiles(source).Select(AddressOf Path.GetFileName).OrderBy(Function(n) n))
         Shut(f)
     End Sub
 
