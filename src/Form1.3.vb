@@ -455,11 +455,23 @@ Partial Public Class Form1
     End Sub
 
     Private Sub mnuContent_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuContent.Click
-        System.Diagnostics.Process.Start("http://www.vendor-site.example/wingdir50help.htm")
+        OpenPage("http://www.vendor-site.example/wingdir50help.htm")
     End Sub
 
     Private Sub mnuDonations_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDonations.Click
-        System.Diagnostics.Process.Start("http://www.vendor-site.example/donations.htm")
+        OpenPage("http://www.vendor-site.example/donations.htm")
+    End Sub
+
+    ''' <summary>
+    ''' Hands a web page to the desktop. Mono's Process.Start finds no program for a web address
+    ''' and throws, so the page then goes to xdg-open, the desktop's opener, by name.
+    ''' </summary>
+    Private Sub OpenPage(ByVal strUrl As String)
+        Try
+            System.Diagnostics.Process.Start(strUrl)
+        Catch ex As System.ComponentModel.Win32Exception
+            System.Diagnostics.Process.Start("xdg-open", strUrl)
+        End Try
     End Sub
 
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing

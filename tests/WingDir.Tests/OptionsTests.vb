@@ -63,6 +63,35 @@ Public Class OptionsTests
     End Sub
 
     <Fact>
+    Public Sub Help_ContentAndDonationsHandTheirPagesToTheDesktopOpener()
+        ' A stand-in xdg-open at the front of PATH writes down each address; nothing reaches the network.
+        Dim bin = NewFolder(), opened = Path.Combine(bin, "opened"), path0 = Environment.GetEnvironmentVariable("PATH")
+        File.WriteAllText(Path.Combine(bin, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" >> """ & opened & """" & vbLf)
+        Process.Start("chmod", "+x " & Path.Combine(bin, "xdg-open")).WaitForExit()
+        Environment.SetEnvironmentVariable("PATH", bin & ":" & path0)
+        Dim f = Open(NewFolder(), NewFolder())
+        Try
+            f.mnuContent.PerformClick()
+            Lines(opened, 1)
+            f.mnuDonations.PerformClick()
+            Assert.Equal({"http://www.vendor-site.example/wingdir50help.htm", "http://www.vendor-site.example/donations.htm"}, Lines(opened, 2))
+            Assert.True(f.Visible)
+        Finally
+            Environment.SetEnvironmentVariable("PATH", path0)
+            Shut(f)
+        End Try
+    End Sub
+
+    ''' <summary>The file's lines once it holds count of them, or as it is after ten seconds.</summary>
+    Private Function Lines(ByVal file As String, ByVal count As Integer) As String()
+        For i = 1 To 100
+            If IO.File.Exists(file) AndAlso IO.File.ReadAllLines(file).Length >= count Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Return If(IO.File.Exists(file), IO.File.ReadAllLines(file), {})
+    End Function
+
+    <Fact>
     Public Sub Exit_SavesTheSettingsThatTheNextFormShows()
         Dim target = NewFolder("t.txt")
         Dim f = Open(NewFolder(), target)
