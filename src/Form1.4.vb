@@ -134,7 +134,9 @@ Partial Public Class Form1
         ckNewer.Checked = True
 
         'initialization
-        HV = HexToString("FFFFFFFFFFFFFFFFFFFF")
+        ' The end marker is made of the highest character, so that a name in Greek or Cyrillic
+        ' letters still sorts below it and is not taken for the end of its list.
+        HV = StrDup(10, ChrW(&HFFFF))
         LV = HexToString("00000000000000000000")
         ' An empty mask would match nothing, so it defaults to all files.
         If myMask = "" Then myMask = "*.*"

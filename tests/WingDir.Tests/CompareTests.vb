@@ -30,12 +30,12 @@ Public Class CompareTests
     <Fact>
     Public Sub Compare_PairsNamesWithoutCaseAndMarksEachPair()
         Dim source = NewFolder(), target = NewFolder()
-        Put(source, "e.txt") : Put(source, "d.txt", "xx") : Put(source, "c.txt", hoursAgo:=2) : Put(source, "B.txt", hoursAgo:=0) : Put(source, "a.txt")
+        Put(source, "e.txt") : Put(source, "d.txt", "xx") : Put(source, "c.txt", hoursAgo:=2) : Put(source, "B.txt", hoursAgo:=0) : Put(source, "a.txt") : Put(source, "Ωmega.txt")
         Put(target, "f.txt") : Put(target, "d.txt", "xxx") : Put(target, "c.txt") : Put(target, "b.txt") : Put(target, "A.TXT")
         Dim f = Open(target, target)
         WingDir.My.MySettings.Default.NewerB = Color.Red
         f.FV1.SelectNode(source, True)
-        Assert.Equal({"a.txt = A.TXT", "B.txt > b.txt", "c.txt < c.txt", "d.txt + d.txt", "e.txt |", "| f.txt"}, Rows(f))
+        Assert.Equal({"a.txt = A.TXT", "B.txt > b.txt", "c.txt < c.txt", "d.txt + d.txt", "e.txt |", "| f.txt", "Ωmega.txt |"}, Rows(f))
         Assert.Equal(Color.Red, RowOf(f, "B.txt").DefaultCellStyle.BackColor)
         Assert.Equal(source, f.tsPath1.Text)
         Shut(f)
