@@ -66,7 +66,7 @@ Partial Public Class Form1
                 FavSource(i) = myList(i)
             Next
 
-            BuildFavorites(("Source"))
+            BuildFavorites("Source")
         End If
 
 
@@ -88,7 +88,7 @@ Partial Public Class Form1
                 FavTarget(i) = myList(i)
             Next
 
-            BuildFavorites(("Target"))
+            BuildFavorites("Target")
         End If
 
     End Sub

@@ -450,7 +450,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub mnuAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAbout.Click
-        strAbout = strTitle & vbCrLf & vbCrLf & My.Application.Info.Copyright.ToString & vbCrLf & My.Application.Info.CompanyName.ToString
+        strAbout = strTitle & vbCrLf & vbCrLf & My.Application.Info.Copyright & vbCrLf & My.Application.Info.CompanyName
         MessageBox.Show(strAbout, strTitle)
     End Sub
 

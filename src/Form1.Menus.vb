@@ -171,7 +171,7 @@ Partial Public Class Form1
                 mnuRename1.Visible = True
                 mnuSep1.Visible = True
             End If
-            ContextMenuStrip1.Show(New Point(Cursor.Position.X, Cursor.Position.Y))
+            ContextMenuStrip1.Show(Cursor.Position)
         End If
     End Sub
 
@@ -193,7 +193,7 @@ Partial Public Class Form1
         Else
             info.lpFile = myPath2 & "\" & info.lpFile
         End If
-        info.nShow = 5
+        info.nShow = SW_SHOW
 
         ' SEE_MASK_INVOKEIDLIST makes the shell run the verb through the item's context menu;
         ' without it the "properties" verb does not open the Properties sheet.
@@ -259,8 +259,6 @@ Partial Public Class Form1
     End Sub
 
     Private Sub mnuRename1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuRename1.Click
-        Dim strFileName As String
-        strFileName = ""
         Grid1.CurrentCell = Grid1.Rows(HoldRow).Cells(HoldColumn)
         If HoldColumn = 0 Then
             ' The old name is kept so CellEndEdit can tell whether it changed and knows which file
