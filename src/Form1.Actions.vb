@@ -166,14 +166,14 @@ Partial Public Class Form1
         ' ReDim (1) gives indices 0 and 1. Only index 1 is set here.
         ReDim a1Name(1) : ReDim a2Name(1) : a1Name(1) = LV : a2Name(1) = LV
         '12/13/06 get path1 from the command line
-        Dim a1 As Integer = 0
+        Dim ArgCount As Integer = 0
         Dim strName As String
-        ' Element 0 of GetCommandLineArgs is the program itself, so a1 = 2 picks the first real
-        ' argument. Any further arguments are ignored. A path that is not a folder is replaced
-        ' just below.
+        ' Element 0 of GetCommandLineArgs is the program itself, so ArgCount = 2 picks the first
+        ' real argument. Any further arguments are ignored. A path that is not a folder is
+        ' replaced just below.
         For Each strName In System.Environment.GetCommandLineArgs
-            a1 = a1 + 1
-            If a1 = 2 Then My.Settings.Path1 = strName
+            ArgCount = ArgCount + 1
+            If ArgCount = 2 Then My.Settings.Path1 = strName
         Next
         'folder1
         If Not System.IO.Directory.Exists(My.Settings.Path1) Then My.Settings.Path1 = My.Application.Info.DirectoryPath

@@ -120,8 +120,8 @@ Partial Public Class Form1
         Application.Exit()
     End Sub
 
-    Private Sub GetFiles(ByVal st As String, ByVal stPath As String)
-        Dim Fse As String
+    Private Sub GetFiles(ByVal side As String, ByVal stPath As String)
+        Dim FileDate As String
         Dim FileName As String
         Dim FileSize As Long
         Dim strFiles() As String
@@ -132,7 +132,7 @@ Partial Public Class Form1
         Cursor = Cursors.WaitCursor
 
         ' Each read starts this side over at index 1, dropping the previous list.
-        If st = "S" Then
+        If side = "S" Then
             a1 = 1
             ReDim a1Name(1)
             ReDim a1Size(1)
@@ -155,15 +155,15 @@ Partial Public Class Form1
                 FileSize = f.Length
                 ' Converting the time to text and back keeps only whole seconds. Two times that
                 ' differ by less than a second will compare equal in the merge.
-                Fse = CStr(f.LastWriteTime)
+                FileDate = CStr(f.LastWriteTime)
 
-                If st = "S" Then
+                If side = "S" Then
                     ReDim Preserve a1Name(a1)
                     ReDim Preserve a1Date(a1)
                     ReDim Preserve a1Size(a1)
                     a1Name(a1) = FileName
                     a1Size(a1) = FileSize
-                    a1Date(a1) = CDate(Fse)
+                    a1Date(a1) = CDate(FileDate)
                     a1 = a1 + 1
                 Else
                     ReDim Preserve a2Name(a2)
@@ -171,7 +171,7 @@ Partial Public Class Form1
                     ReDim Preserve a2Size(a2)
                     a2Name(a2) = FileName
                     a2Size(a2) = FileSize
-                    a2Date(a2) = CDate(Fse)
+                    a2Date(a2) = CDate(FileDate)
                     a2 = a2 + 1
                 End If
             Next
@@ -179,7 +179,7 @@ Partial Public Class Form1
             ' names fill slots 1 to 3, slot 4 stays empty, and slot 5 gets HV. Both slots read as
             ' the end. Only the name array is extended; sizes and dates are read only for real
             ' names.
-            If st = "S" Then
+            If side = "S" Then
                 ReDim Preserve a1Name(a1 + 1)
                 a1Name(a1 + 1) = HV
             Else
@@ -196,7 +196,7 @@ Partial Public Class Form1
 
             ' On failure, the message is shown in red on this side's status label. The grid is
             ' still reloaded with whatever this side holds.
-            If st = "S" Then
+            If side = "S" Then
                 tsPath1.Text = ex.Message
                 tsPath1.ForeColor = Color.Red
             Else

@@ -104,7 +104,7 @@ Partial Public Class Form1
 #End Region
 
   Dim ErrorMsg As String
-  Dim HoldFileName As String 'var to pass the file to the move to recycle prog
+  Dim HoldFileName As String 'the file's name before a rename, for Grid1_CellEndEdit
   Dim HoldColumn As Integer
   Dim HoldRow As Integer
   Dim HV As String
